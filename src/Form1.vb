@@ -88,10 +88,10 @@ Public Class Form1
             vastus3(kysimusenr) = andmed(4)
             vastus4(kysimusenr) = andmed(5)
             oigevastus(kysimusenr) = CInt(andmed(6))
-            valeVTegevus(kysimusenr) = CInt(andmed(7))
-            valeVSamm(kysimusenr) = CInt(andmed(8))
-            oigeVTegevus(kysimusenr) = CInt(andmed(9))
-            oigeVSamm(kysimusenr) = CInt(andmed(10))
+            valeVTegevus(kysimusenr) = CInt(andmed(9))
+            valeVSamm(kysimusenr) = CInt(andmed(10))
+            oigeVTegevus(kysimusenr) = CInt(andmed(7))
+            oigeVSamm(kysimusenr) = CInt(andmed(8))
             ' Colours are stored as signed ARGB integers, e.g. opaque black is -16777216 and white
             ' is -1.
             raam(kysimusenr) = Color.FromArgb(CInt(andmed(11)))
