@@ -71,36 +71,39 @@ Public Class Form1
     ''' than 103 lines throw.
     ''' </summary>
     Sub loeandmed()
-        kysimusenr = 0
-        rida = fail.ReadLine()
-        While rida IsNot Nothing
-            andmed = rida.Split(";")
-            ' Only the exact text "jah" marks a question as asked; anything else counts as not
-            ' asked.
-            If andmed(0).Equals("jah") Then
-                kysitakse(kysimusenr) = True
-            Else
-                kysitakse(kysimusenr) = False
-            End If
-            kysimus(kysimusenr) = andmed(1)
-            vastus1(kysimusenr) = andmed(2)
-            vastus2(kysimusenr) = andmed(3)
-            vastus3(kysimusenr) = andmed(4)
-            vastus4(kysimusenr) = andmed(5)
-            oigevastus(kysimusenr) = CInt(andmed(6))
-            valeVTegevus(kysimusenr) = CInt(andmed(9))
-            valeVSamm(kysimusenr) = CInt(andmed(10))
-            oigeVTegevus(kysimusenr) = CInt(andmed(7))
-            oigeVSamm(kysimusenr) = CInt(andmed(8))
-            ' Colours are stored as signed ARGB integers, e.g. opaque black is -16777216 and white
-            ' is -1.
-            raam(kysimusenr) = Color.FromArgb(CInt(andmed(11)))
-            taust(kysimusenr) = Color.FromArgb(CInt(andmed(12)))
-            numbrivarv(kysimusenr) = Color.FromArgb(CInt(andmed(13)))
-            kysimusenr += 1
+        Try
+            kysimusenr = 0
             rida = fail.ReadLine()
-        End While
-        fail.Close()
+            While rida IsNot Nothing
+                andmed = rida.Split(";")
+                ' Only the exact text "jah" marks a question as asked; anything else counts as not
+                ' asked.
+                If andmed(0).Equals("jah") Then
+                    kysitakse(kysimusenr) = True
+                Else
+                    kysitakse(kysimusenr) = False
+                End If
+                kysimus(kysimusenr) = andmed(1)
+                vastus1(kysimusenr) = andmed(2)
+                vastus2(kysimusenr) = andmed(3)
+                vastus3(kysimusenr) = andmed(4)
+                vastus4(kysimusenr) = andmed(5)
+                oigevastus(kysimusenr) = CInt(andmed(6))
+                valeVTegevus(kysimusenr) = CInt(andmed(9))
+                valeVSamm(kysimusenr) = CInt(andmed(10))
+                oigeVTegevus(kysimusenr) = CInt(andmed(7))
+                oigeVSamm(kysimusenr) = CInt(andmed(8))
+                ' Colours are stored as signed ARGB integers, e.g. opaque black is -16777216 and white
+                ' is -1.
+                raam(kysimusenr) = Color.FromArgb(CInt(andmed(11)))
+                taust(kysimusenr) = Color.FromArgb(CInt(andmed(12)))
+                numbrivarv(kysimusenr) = Color.FromArgb(CInt(andmed(13)))
+                kysimusenr += 1
+                rida = fail.ReadLine()
+            End While
+        Finally
+            fail.Close()
+        End Try
     End Sub
 
 
@@ -387,10 +390,10 @@ Public Class Form1
 
     Sub SalvestaToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SalvestaToolStripMenuItem.Click
         salvestamassiivi()
-        ' salvestamassiivi has just set muudetud, so it is cleared here.
-        muudetud = False
         If failavatud Then
-            kirjutamisfail = New StreamWriter(failinimi)
+            ' salvestamassiivi has just set muudetud, so it is cleared here.
+            muudetud = False
+            kirjutamisfail = New StreamWriter(failipath)
             kirjutafaili()
         Else
             salvestaDialoog.ShowDialog()

@@ -33,6 +33,18 @@ Friend Module Kasutaja
         Tekita(kast, "OnSelectionChangeCommitted", EventArgs.Empty)
     End Sub
 
+    ''' <summary>
+    ''' The user's Cancel in the next dialog that opens: the newest open form is closed.
+    ''' </summary>
+    Sub Loobu()
+        Dim kell As New Timer With {.Interval = 100}
+        AddHandler kell.Tick, Sub()
+                                  kell.Dispose()
+                                  Application.OpenForms(Application.OpenForms.Count - 1).Close()
+                              End Sub
+        kell.Start()
+    End Sub
+
     Sub Ava(ByVal f As T2ring_kys.Form1, ByVal fail As String)
         f.avaDialoog.FileName = fail
         Tekita(f.avaDialoog, "OnFileOk", New CancelEventArgs())
@@ -150,7 +162,17 @@ Public Class Form1Tests
     <Fact>
     Public Sub Salvesta_KirjutabAvatudFaili()
         Dim f = Alusta()
-        Dim fail = KaheRuuduFail()
+        ' The name dialog cancelled: the set stays unsaved, so Välju asks.
+        Loobu()
+        f.SalvestaToolStripMenuItem.PerformClick()
+        f.VäljuToolStripMenuItem.PerformClick()
+        Assert.False(f.IsDisposed)
+        Assert.True(Global.T2ring_kys.My.MyProject.Forms.Form2.Visible)
+        ' A folder whose name holds "\": Salvesta writes to the whole path, not to the text after it.
+        Dim kaust = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString("N") & "\kaust")
+        Directory.CreateDirectory(kaust)
+        Dim fail = Path.Combine(kaust, "ruudud.kys")
+        File.Move(KaheRuuduFail(), fail)
         Ava(f, fail)
         f.kysimuskast.Text = "Muudetud"
         f.SalvestaToolStripMenuItem.PerformClick()
