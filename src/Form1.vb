@@ -46,7 +46,7 @@ Public Class Form1
     Dim numbrivarv(0 To 102) As Color
 
 
-    Private Sub Form3_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         tyhistaFailinimi()
         filepath = CurDir() 'hangib programmi asukoha(faili)
         taidadefaultmassiivid()
