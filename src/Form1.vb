@@ -8,7 +8,7 @@ Imports System.Math
 Public Class Form1
     Dim fail As StreamReader
     Dim kirjutamisfail As StreamWriter
-    Dim filepath As String
+    Dim algkaust As String
     Dim rida As String
     Dim kysimusenr As Integer = 1 'Hakkab alates küsimusest number üks, mitte null
     Dim i As Integer
@@ -48,7 +48,7 @@ Public Class Form1
 
     Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         tyhistaFailinimi()
-        filepath = CurDir() 'hangib programmi asukoha(faili)
+        algkaust = CurDir() 'hangib programmi asukoha(faili)
         taidadefaultmassiivid()
         taidalahtrid()
     End Sub
