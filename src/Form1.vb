@@ -1,5 +1,4 @@
 Imports System.IO
-Imports System.Math
 
 ''' <summary>
 ''' Editor form. Each square has one slot in the parallel arrays, and the controls show one square
@@ -13,7 +12,6 @@ Public Class Form1
     Dim kysimusenr As Integer = 1 'Hakkab alates küsimusest number üks, mitte null
     Dim i As Integer
 
-    Dim asi As System.Windows.Forms.FormClosedEventArgs
     Public muudetud As Boolean = False
     Dim failavatud As Boolean
     Dim failipath As String
