@@ -194,12 +194,12 @@ Public Class Form1
         'Kõigepealt joonistab asukohamärgi, siis numbri
         e.Graphics.SmoothingMode = Drawing2D.SmoothingMode.AntiAlias 'saab ilusama ring
         ' The 36 px circle fits inside the 41 by 40 picture box.
-        e.Graphics.FillEllipse(New SolidBrush(Color.FromArgb(taust(kysimusenr).ToArgb)), 0, 0, 36, 36) 'täidab asukohamärgi
-        e.Graphics.DrawEllipse(New Pen(Color.FromArgb(raam(kysimusenr).ToArgb), 1), 0, 0, 36, 36)
+        e.Graphics.FillEllipse(New SolidBrush(taust(kysimusenr)), 0, 0, 36, 36) 'täidab asukohamärgi
+        e.Graphics.DrawEllipse(New Pen(raam(kysimusenr), 1), 0, 0, 36, 36)
         '^ tyhistab asukohamärgi vana raami, siis joonistab selle uuesti
         numbrinihex = arvutaNumbriNiheX(kysimusenr)
         ' Draws the one-based number: index 4 shows "5".
-        e.Graphics.DrawString(kysimusenr + 1, tekst, New SolidBrush(Color.FromArgb(numbrivarv(kysimusenr).ToArgb)), numbrinihex, numbrinihey)
+        e.Graphics.DrawString(kysimusenr + 1, tekst, New SolidBrush(numbrivarv(kysimusenr)), numbrinihex, numbrinihey)
         '\__kirjutab numbri sinna
     End Sub
 
