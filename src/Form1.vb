@@ -389,8 +389,6 @@ Public Class Form1
     Sub SalvestaToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SalvestaToolStripMenuItem.Click
         salvestamassiivi()
         If failavatud Then
-            ' salvestamassiivi has just set muudetud, so it is cleared here.
-            muudetud = False
             kirjutamisfail = New StreamWriter(failipath)
             kirjutafaili()
         Else
